@@ -62,7 +62,7 @@ Partial Public Class Popup_TickerDetail
         drFund = dtFundamentals.NewRow
         drFund("Fundamental") = "Daily dollar volume"
         drFund("Criteria") = "> $1M per day"
-        drFund("Description") = "At least $100M in shares move on an average day"
+        drFund("Description") = "At least $1M in shares move on an average day"
         dtFundamentals.Rows.Add(drFund)
 
         drFund = dtFundamentals.NewRow
