@@ -27,7 +27,6 @@ Public Class OfflineTransactionList
         transaction.AccountID = accountID
         transaction.TransactionAmount = transactionAmount
         Items.Add(transaction)
-        Exit Sub
     End Sub
 
     Public Shared Function Load(ByVal path As String) As OfflineTransactionList
