@@ -94,7 +94,7 @@ Partial Public Class Popup_TickerDetail
     End Function
 
     Private Function GetLegendGridStyle() As DataGridTableStyle
-        Dim dgStyle As New DataGridTableStyle
+        Dim dgStyle As DataGridTableStyle
         ' "Fundamentals" must match the table name in GetFundamentals.
         dgStyle = EAMCommon.GetTableGridStyle("Fundamentals", False, False, Color.Beige)
         With dgStyle
